@@ -250,7 +250,7 @@ Module Module1
                     Res2 = Units * 1000
                     Res3 = Units * 0.001
                     Res4 = Units * 0.000001
-                    Res5 = Units * 0.0000000098067
+                    Res5 = Units * 0.0098067
                     Res6 = Units * 0.002204621
                     Res7 = Units * 5
                     Res8 = Units * 0.0321507474
@@ -267,7 +267,7 @@ Module Module1
                     Res2 = Units * 1000000
                     Res3 = Units * 1000 'gm
                     Res4 = Units * 0.001 'tons
-                    Res5 = Units * 0.000009806652000000001 ' Newton
+                    Res5 = Units * 9.806652000000001 ' Newton
                     Res6 = Units * 2.204621 ' Pounds
                     Res7 = Units * 5000 'carats
                     Res8 = Units * 32.150747396 'troy ounces
@@ -284,7 +284,7 @@ Module Module1
                     Res1 = Units * 1000000000 'micrograms
                     Res2 = Units * 1000000 'milligrams
                     Res3 = Units * 1000 'kilograms
-                    Res4 = Units * 0.009806651999999999 'newtons
+                    Res4 = Units * 9806.651999999999 'newtons
                     Res5 = Units * 2204.621 'pounds
                     Res6 = Units * 5000000 'carats
                     Res7 = Units * 32150.747396 'troy ounces
@@ -316,7 +316,7 @@ Module Module1
                     Res3 = Units * 453.59270369000006 ' Grams
                     Res4 = Units * 0.4535927037 ' Kilograms
                     Res5 = Units * 0.0004535927 ' Tons
-                    Res6 = Units * 0.0000044482258000000004 ' Newtons
+                    Res6 = Units * 4.4482258000000004 ' Newtons
                     Res7 = Units * 2267.9635184000003 ' Karats
                     Res8 = Units * 14.583344437000001 'Troy Ounces
                     unitname1 = " микрограм"
@@ -410,7 +410,7 @@ Module Module1
                     Res2 = Units * 10000000
                     Res3 = Units * 1000
                     Res4 = Units * 0.001
-                    Res5 = Units * 0.0001
+                    Res5 = Units * 0.1
                     unitname1 = " кв.мм."
                     unitname2 = " кв.см"
                     unitname3 = " кв.м."
@@ -420,13 +420,13 @@ Module Module1
                     Res1 = Units * 10000000000
                     Res2 = Units * 100000000
                     Res3 = Units * 10000
-                    Res3 = Units * 0.01
-                    Res4 = Units * 10
+                    Res4 = Units * 0.01
+                    Res5 = Units * 10
                     unitname1 = " кв.мм."
-                    unitname1 = " кв.см"
-                    unitname2 = " кв.м"
-                    unitname3 = " кв.км"
-                    unitname4 = " дка"
+                    unitname2 = " кв.см"
+                    unitname3 = " кв.м"
+                    unitname4 = " кв.км"
+                    unitname5 = " дка"
                 Case 31 'FROM kW
                     Res1 = Units * 0.001
                     Res2 = Units * 0.000001
@@ -992,37 +992,30 @@ Module Module1
     Function FormatText() As Integer
         If Form1.NOption.Checked = True Then
             ' A Res that is not a number, such as the h:m:s text or an empty slot, makes
-            ' FormatNumber raise. The assignment is then skipped, the box keeps its previous text,
-            ' and the following line still appends the label to it.
+            ' FormatNumber raise. The assignment is then skipped, and the box keeps the text that
+            ' Convert wrote, label included.
             On Error Resume Next
             DecimalNumber1 = Res1
             ' FormatNumber converts the decimals text to an integer and uses the current culture's
             ' separators and grouping. For example, 3.280839895 with 2 decimals shows 3.28.
-            Form1.TextBox2.Text = FormatNumber(DecimalNumber1, Form1.DecimalList.Text)
             ' The label is added after formatting because the text with the label attached is no
-            ' longer a number FormatNumber could read.
-            Form1.TextBox2.Text = Form1.TextBox2.Text & unitname1
+            ' longer a number FormatNumber could read, in the same statement so that it is skipped
+            ' with it.
+            Form1.TextBox2.Text = FormatNumber(DecimalNumber1, Form1.DecimalList.Text) & unitname1
             DecimalNumber2 = Res2
-            Form1.TextBox3.Text = FormatNumber(DecimalNumber2, Form1.DecimalList.Text)
-            Form1.TextBox3.Text = Form1.TextBox3.Text & unitname2
+            Form1.TextBox3.Text = FormatNumber(DecimalNumber2, Form1.DecimalList.Text) & unitname2
             DecimalNumber3 = Res3
-            Form1.TextBox4.Text = FormatNumber(DecimalNumber3, Form1.DecimalList.Text)
-            Form1.TextBox4.Text = Form1.TextBox4.Text & unitname3
+            Form1.TextBox4.Text = FormatNumber(DecimalNumber3, Form1.DecimalList.Text) & unitname3
             DecimalNumber4 = Res4
-            Form1.TextBox5.Text = FormatNumber(DecimalNumber4, Form1.DecimalList.Text)
-            Form1.TextBox5.Text = Form1.TextBox5.Text & unitname4
+            Form1.TextBox5.Text = FormatNumber(DecimalNumber4, Form1.DecimalList.Text) & unitname4
             DecimalNumber5 = Res5
-            Form1.TextBox6.Text = FormatNumber(DecimalNumber5, Form1.DecimalList.Text)
-            Form1.TextBox6.Text = Form1.TextBox6.Text & unitname5
+            Form1.TextBox6.Text = FormatNumber(DecimalNumber5, Form1.DecimalList.Text) & unitname5
             DecimalNumber6 = Res6
-            Form1.TextBox7.Text = FormatNumber(DecimalNumber6, Form1.DecimalList.Text)
-            Form1.TextBox7.Text = Form1.TextBox7.Text & unitname6
+            Form1.TextBox7.Text = FormatNumber(DecimalNumber6, Form1.DecimalList.Text) & unitname6
             DecimalNumber7 = Res7
-            Form1.TextBox8.Text = FormatNumber(DecimalNumber7, Form1.DecimalList.Text)
-            Form1.TextBox8.Text = Form1.TextBox8.Text & unitname7
+            Form1.TextBox8.Text = FormatNumber(DecimalNumber7, Form1.DecimalList.Text) & unitname7
             DecimalNumber8 = Res8
-            Form1.TextBox9.Text = FormatNumber(DecimalNumber8, Form1.DecimalList.Text)
-            Form1.TextBox9.Text = Form1.TextBox9.Text & unitname8
+            Form1.TextBox9.Text = FormatNumber(DecimalNumber8, Form1.DecimalList.Text) & unitname8
         End If
     End Function
 
