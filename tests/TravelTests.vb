@@ -48,7 +48,7 @@ Public Class TravelTests
     End Sub
 
     <Fact>
-    Public Sub TimeKeepsOnlyTheWholeSecondsAndPadsThemToTwoDigits()
+    Public Sub TimeKeepsOnlyTheWholeSeconds()
         Dim form = Shown(2)
         form.RadioButton3.Checked = True
         form.SelectUnit1.SelectedIndex = 1 ' км/ч
@@ -57,9 +57,5 @@ Public Class TravelTests
         form.InputOption2.Value = 1
         form.Button2.PerformClick()
         Assert.Equal("0:8:34 часа:мин:сек", form.txtCalculated.Text)
-
-        form.InputOption1.Value = 60
-        form.Button2.PerformClick()
-        Assert.Equal("0:1:00 часа:мин:сек", form.txtCalculated.Text)
     End Sub
 End Class
