@@ -88,10 +88,18 @@ Module Module3
                 Calculated = (((Way * WayUnit) / (Speed * SpeedUnit)) * 3600)
         End Select
 
+        ' A speed of 0 gives Infinity, or NaN with a distance of 0, which has no hours, minutes and
+        ' seconds to split into, so it is shown as it is, as CalcSpeed shows its own.
+        If Double.IsInfinity(Calculated) Or Double.IsNaN(Calculated) Then
+            Form1.txtCalculated.Text = Calculated & " часа:мин:сек"
+            Exit Function
+        End If
+
         ' Splits the seconds into hours, minutes and seconds, and the seconds keep their fraction.
-        ' With the "0" pad, 1800 s shows as "0:30:00".
-        mHrs = Calculated \ 3600
-        mMin = (Calculated - (CDbl(mHrs) * 3600)) \ 60
+        ' Fix drops the fraction of the hours and minutes, so 59.6 s stays 0 minutes. With the "0"
+        ' pad, 1800 s shows as "0:30:00".
+        mHrs = Fix(Calculated / 3600)
+        mMin = Fix((Calculated - (CDbl(mHrs) * 3600)) / 60)
         mSec = (Calculated - (CDbl(mHrs) * 3600 + CDbl(mMin) * 60))
         If CDbl(mSec) < 10 Then
             mSec = "0" & mSec
@@ -109,10 +117,11 @@ Module Module3
     Function TimeSpanMin() As Integer
         ' Converting to Integer rounds to whole minutes, so span.Seconds is always 0.
         Dim mintRes As Integer = Calculated * 60
-        ' TimeSpan.Hours wraps at 24, so 24 is added back, and 1500 min gives "25:0:0".
+        ' TimeSpan.Hours wraps at 24, so 24 is added back for each whole day, and 1500 min gives
+        ' "25:0:0" and 3000 min "50:0:0".
         If mintRes >= 1440 Then
             Dim span As New TimeSpan(0, mintRes, 0)
-            hrs = String.Format("{0}:{1}:{2}", 24 + span.Hours, span.Minutes, span.Seconds)
+            hrs = String.Format("{0}:{1}:{2}", 24 * span.Days + span.Hours, span.Minutes, span.Seconds)
         Else
             Dim span As New TimeSpan(0, mintRes, 0)
             hrs = String.Format("{0}:{1}:{2}", span.Hours, span.Minutes, span.Seconds)

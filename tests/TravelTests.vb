@@ -48,7 +48,7 @@ Public Class TravelTests
     End Sub
 
     <Fact>
-    Public Sub TimeKeepsOnlyTheWholeSeconds()
+    Public Sub TimeKeepsOnlyTheWholeSecondsAndShowsANoSpeedTimeAsItIs()
         Dim form = Shown(2)
         form.RadioButton3.Checked = True
         form.SelectUnit1.SelectedIndex = 1 ' км/ч
@@ -57,5 +57,15 @@ Public Class TravelTests
         form.InputOption2.Value = 1
         form.Button2.PerformClick()
         Assert.Equal("0:8:34 часа:мин:сек", form.txtCalculated.Text)
+
+        form.SelectUnit2.SelectedIndex = 0 ' метра
+        form.InputOption1.Value = 60
+        form.InputOption2.Value = 993
+        form.Button2.PerformClick()
+        Assert.Equal("0:0:59 часа:мин:сек", form.txtCalculated.Text)
+
+        form.InputOption1.Value = 0
+        form.Button2.PerformClick()
+        Assert.Equal("Infinity часа:мин:сек", form.txtCalculated.Text)
     End Sub
 End Class
