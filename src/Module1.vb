@@ -898,11 +898,11 @@ Module Module1
                 Case 70 'FROM час:минута:секунда
                     Dim v1, v2, ostatuk1, ostatuk2 As Double
 
-                    ' The \ operator rounds its operands to whole numbers before dividing. For
-                    ' example, 3725 seconds gives 1 hour, (3725 - 3600) \ 60 = 2 minutes and 3725
+                    ' Fix drops the fraction of each quotient, so 59.6 seconds stays 0 minutes. For
+                    ' example, 3725 seconds gives 1 hour, (3725 - 3600) / 60 = 2 minutes and 3725
                     ' - 3720 = 5 seconds, shown as "1:2:5". The fields are not zero-padded.
-                    v1 = Units \ 3600
-                    ostatuk1 = (Units - v1 * 3600) \ 60
+                    v1 = Fix(Units / 3600)
+                    ostatuk1 = Fix((Units - v1 * 3600) / 60)
                     ostatuk2 = Units - (v1 * 3600 + ostatuk1 * 60)
                     Res1 = v1 & ":" & ostatuk1 & ":" & ostatuk2
 
@@ -919,8 +919,8 @@ Module Module1
                     Units = Units * 60
                     ' Same split as the seconds case, applied after turning minutes into seconds.
                     ' For example, 90 minutes = 5400 seconds, shown as "1:30:0".
-                    v1 = Units \ 3600
-                    ostatuk1 = (Units - v1 * 3600) \ 60
+                    v1 = Fix(Units / 3600)
+                    ostatuk1 = Fix((Units - v1 * 3600) / 60)
                     ostatuk2 = Units - (v1 * 3600 + ostatuk1 * 60)
                     Res1 = v1 & ":" & ostatuk1 & ":" & ostatuk2
 
@@ -935,8 +935,8 @@ Module Module1
                     Dim v1, v2, ostatuk1, ostatuk2 As Double
 
                     Units = Units * 3600
-                    v1 = Units \ 3600
-                    ostatuk1 = (Units - v1 * 3600) \ 60
+                    v1 = Fix(Units / 3600)
+                    ostatuk1 = Fix((Units - v1 * 3600) / 60)
                     ostatuk2 = Units - (v1 * 3600 + ostatuk1 * 60)
                     Res1 = v1 & ":" & ostatuk1 & ":" & ostatuk2
 
@@ -954,8 +954,8 @@ Module Module1
                     ' Days are turned into seconds first, and the hour field is never wrapped into
                     ' days. For example, 1.5 days = 129600 seconds, shown as "36:0:0".
                     Units = Units * 86400
-                    v1 = Units \ 3600
-                    ostatuk1 = (Units - v1 * 3600) \ 60
+                    v1 = Fix(Units / 3600)
+                    ostatuk1 = Fix((Units - v1 * 3600) / 60)
                     ostatuk2 = Units - (v1 * 3600 + ostatuk1 * 60)
                     Res1 = v1 & ":" & ostatuk1 & ":" & ostatuk2
 
