@@ -227,7 +227,7 @@ Module Module2
                     txtEnable = 3
                 End If
                 If Form1.Volume.Checked = True Then
-                    Form1.In1.Text = "l (образуваща) ="
+                    Form1.In1.Text = "h (височина) ="
                     Form1.In2.Text = "r (радиус на основата) ="
                     Form1.In3.Text = "r (радиус на горна основа) ="
                     Form1.In4.Text = "--"
@@ -477,8 +477,12 @@ Module Module2
         On Error Resume Next
 
         ' Each text-to-Double conversion uses the current culture's number format. If a box is
-        ' empty or unparsable, the assignment is skipped, so that variable keeps whatever it held
-        ' after the previous calculation.
+        ' empty or unparsable, the assignment is skipped, so that variable stays NaN and a result
+        ' that uses it shows NaN rather than a figure from the previous calculation.
+        inp1 = Double.NaN
+        inp2 = Double.NaN
+        inp3 = Double.NaN
+        inp4 = Double.NaN
         inp1 = Form1.txtInput1.Text
         inp2 = Form1.txtInput2.Text
         inp3 = Form1.txtInput3.Text

@@ -19,10 +19,18 @@ Public Class GeometryTests
         form.Button1.PerformClick()
         Assert.Equal("V =", form.OutRes.Text)
         Assert.Equal("28", form.txtRes.Text)
+
+        form.Shapes.SelectedIndex = 6 ' Пресечен конус
+        Assert.Equal("h (височина) =", form.In1.Text)
+        form.txtInput1.Text = "3"
+        form.txtInput2.Text = "2"
+        form.txtInput3.Text = "1"
+        form.Button1.PerformClick()
+        Assert.Equal("21.9905", form.txtRes.Text)
     End Sub
 
     <Fact>
-    Public Sub SpacesInAnInputAreDroppedBeforeItIsRead()
+    Public Sub SpacesInAnInputAreDroppedAndAnEmptyOneGivesNoFigure()
         Dim form = Shown(1)
         form.Shapes.SelectedIndex = 14 ' Кръг
         form.Perimeter.Checked = True
@@ -30,6 +38,10 @@ Public Class GeometryTests
         form.Button1.PerformClick()
         Assert.Equal("1000", form.txtInput1.Text)
         Assert.Equal("6283", form.txtRes.Text)
+
+        form.txtInput1.Text = ""
+        form.Button1.PerformClick()
+        Assert.Equal("NaN", form.txtRes.Text)
     End Sub
 
     <Fact>
