@@ -99,16 +99,14 @@ Module Module3
         ' Fix drops the fraction of the hours and minutes, so 59.6 s stays 0 minutes. With the "0"
         ' pad, 1800 s shows as "0:30:00".
         mHrs = Fix(Calculated / 3600)
-        mMin = Fix((Calculated - (CDbl(mHrs) * 3600)) / 60)
-        mSec = (Calculated - (CDbl(mHrs) * 3600 + CDbl(mMin) * 60))
-        If CDbl(mSec) < 10 Then
+        mMin = Fix((Calculated - (mHrs * 3600)) / 60)
+        mSec = (Calculated - (mHrs * 3600 + mMin * 60))
+        If mSec < 10 Then
             mSec = "0" & mSec
         End If
-        ' Substring(0, Length − (Length − 2)) keeps only the first two characters, so "12.75"
-        ' becomes "12".
+        ' Only the first two characters are kept, so "12.75" becomes "12".
         If mSec.Length > 4 Then
-            Dim mLen As Integer = mSec.Length - 2
-            mSec = mSec.Substring(0, mSec.Length - mLen)
+            mSec = mSec.Substring(0, 2)
         End If
         hrs = (mHrs & ":" & mMin & ":" & mSec)
         Form1.txtCalculated.Text = hrs & " часа:мин:сек"
