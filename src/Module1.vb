@@ -316,7 +316,7 @@ Module Module1
                     Res3 = Units * 453.59270369000006 ' Grams
                     Res4 = Units * 0.4535927037 ' Kilograms
                     Res5 = Units * 0.0004535927 ' Tons
-                    Res6 = Units * 4.4482258000000004 ' Newtons
+                    Res6 = Units * 4.4482258 ' Newtons
                     Res7 = Units * 2267.9635184000003 ' Karats
                     Res8 = Units * 14.583344437000001 'Troy Ounces
                     unitname1 = " микрограм"
@@ -896,7 +896,7 @@ Module Module1
                     unitname5 = " MB"
                     unitname6 = " GB"
                 Case 70 'FROM час:минута:секунда
-                    Dim v1, v2, ostatuk1, ostatuk2 As Double
+                    Dim v1, ostatuk1, ostatuk2 As Double
 
                     ' Fix drops the fraction of each quotient, so 59.6 seconds stays 0 minutes. For
                     ' example, 3725 seconds gives 1 hour, (3725 - 3600) / 60 = 2 minutes and 3725
@@ -914,7 +914,7 @@ Module Module1
                     unitname1 = " часа:мин:сек"
                     unitname2 = " минути"
                 Case 71 'FROM минути
-                    Dim v1, v2, ostatuk1, ostatuk2 As Double
+                    Dim v1, ostatuk1, ostatuk2 As Double
 
                     Units = Units * 60
                     ' Same split as the seconds case, applied after turning minutes into seconds.
@@ -932,7 +932,7 @@ Module Module1
                     unitname1 = " часа:мин:сек"
                     unitname2 = " секунди"
                 Case 72 ' FROM часа
-                    Dim v1, v2, ostatuk1, ostatuk2 As Double
+                    Dim v1, ostatuk1, ostatuk2 As Double
 
                     Units = Units * 3600
                     v1 = Fix(Units / 3600)
@@ -949,7 +949,7 @@ Module Module1
                     unitname2 = " секунди"
                     unitname3 = " минути"
                 Case 73 'FROM дни
-                    Dim v1, v2, ostatuk1, ostatuk2 As Double
+                    Dim v1, ostatuk1, ostatuk2 As Double
 
                     ' Days are turned into seconds first, and the hour field is never wrapped into
                     ' days. For example, 1.5 days = 129600 seconds, shown as "36:0:0".
